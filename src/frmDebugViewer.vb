@@ -159,12 +159,17 @@ Public Class frmDebugViewer
 	Private Sub mnuContents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContents.Click
 
 
-        Process.Start(mcst_strHelp)
+        ' Process.Start("") throws, so an unset address opens nothing.
+        If mcst_strHelp.Length > 0 Then
+            Process.Start(mcst_strHelp)
+        End If
 
 	End Sub
 
 	Private Sub mnuDemand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDemand.Click
-        Process.Start(mcst_strDemand)
+        If mcst_strDemand.Length > 0 Then
+            Process.Start(mcst_strDemand)
+        End If
     End Sub
 
 	Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click

@@ -160,7 +160,10 @@ Public Class frmDebugViewerTests
     End Sub
 
     <Fact>
-    Public Sub AboutShowsProgramVersionAndCopyright()
+    Public Sub HelpMenuShowsAboutAndUnsetPagesOpenNothing()
+        m_frmViewer.mnuContents.PerformClick()
+        m_frmViewer.mnuDemand.PerformClick()
+
         Dim lfrmAbout As ZenvaVex.frmAbout = Nothing
         msub_onDialog(Sub(pfrmDialog)
                           lfrmAbout = CType(pfrmDialog, ZenvaVex.frmAbout)
