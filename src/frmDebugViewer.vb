@@ -15,7 +15,7 @@ Public Class frmDebugViewer
     Friend f_strDataBaseFile As String
     Friend f_strSQL As String
 
-    Private m_objRedistry As edtRegistryD
+    Private m_objRegistry As edtRegistryD
 #End Region
 
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
@@ -79,16 +79,16 @@ Public Class frmDebugViewer
 	End Sub
 
     Private Sub frmDebugViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim m_objRegistry As ZenvaVex.edtRegistryD
+        Dim lobjRegistry As ZenvaVex.edtRegistryD
 
-        m_objRegistry = New ZenvaVex.edtRegistryD
+        lobjRegistry = New ZenvaVex.edtRegistryD
 
 
         ' The title is reset on every start, and this code never saves a custom title.
         Me.Text = mcst_strProgramName
 
         'データベースファイル
-        Me.f_strDataBaseFile = m_objRegistry.gfnc_strRegistry(mcst_strProgramID, "DataBaseFile", False)
+        Me.f_strDataBaseFile = lobjRegistry.gfnc_strRegistry(mcst_strProgramID, "DataBaseFile", False)
 
         lblDataBaseFileName.Text = Me.f_strDataBaseFile
 
