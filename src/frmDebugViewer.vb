@@ -55,11 +55,7 @@ Public Class frmDebugViewer
 			msub_getData()
 
         Else
-            Dim lstrTemp As String
-
-            lstrTemp = "データベースへの接続情報が指定されていません"
-
-            MsgBox(lstrTemp, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, mcst_strProgramName)
+            MsgBox("データベースへの接続情報が指定されていません", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, mcst_strProgramName)
         End If
     End Sub
 
@@ -69,12 +65,7 @@ Public Class frmDebugViewer
 		If Not Me.f_strSQL Is Nothing AndAlso (Me.f_strDataBaseFile.Length > 0 And Me.f_strSQL.Trim.Length > 0) Then
 			Dim lcls_ACCESS As New conAccess(Me.f_strDataBaseFile, True)
 
-			Dim lobjData As Object
-
-
-			lobjData = lcls_ACCESS.gfnc_getDataTable(Me.f_strSQL)
-
-			Me.DataGridView1.DataSource = lobjData
+			Me.DataGridView1.DataSource = lcls_ACCESS.gfnc_getDataTable(Me.f_strSQL)
         End If
 	End Sub
 
